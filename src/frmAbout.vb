@@ -1,0 +1,13 @@
+Imports Utility.Method
+
+Public Class frmAbout
+
+    Private Sub frmAbout_Load(sender As Object, e As EventArgs) Handles Me.Load
+        Me.lblPackageID.Text = GetPackageID()
+    End Sub
+
+    Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click
+        Me.Close()
+    End Sub
+
+End Class
