@@ -134,6 +134,74 @@ Public Class frmMain
         End Try
     End Sub
 
+    Private Sub btnResize_Click(sender As Object, e As EventArgs)
+        Try
+            If Me.lstImages.Items.Count = 0 Then Throw New Exception("There are no images to resize. Select a folder with images first.")
+
+            ' Blank, or anything not above zero, means not given.
+            Dim iWidth = CInteger(Me.txtWidth.Text)
+            Dim iHeight = CInteger(Me.txtHeight.Text)
+            If iWidth <= 0 AndAlso iHeight <= 0 Then Throw New Exception("Enter a width, a height or both.")
+
+            Dim sSourceDirectory = habitat.General.PreviousFileDirectory
+            Dim sTargetDirectory = sSourceDirectory
+            If Me.chkCopyImages.Checked Then
+                If Not VerifyDirectory(Me.txtCopyTo.Text) Then Throw New Exception("Select an existing folder to copy the images into.")
+                sTargetDirectory = Me.txtCopyTo.Text
+            End If
+
+            Dim xQuality = DetermineQualityLevel()
+            Dim iCount = Me.lstImages.Items.Count
+
+            DisableControls(True)
+            Me.prgStatus.Maximum = iCount
+
+            For iImage = 1 To iCount
+                Dim sFileName = CStr(Me.lstImages.Items(iImage - 1))
+                ShowProgress(iImage, "Resizing " & sFileName)
+
+                ' Read the whole file and release it, so the original can be overwritten.
+                Using oOriginal = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(IO.Path.Combine(sSourceDirectory, sFileName))))
+                    Dim iNewWidth = If(iWidth > 0, iWidth, oOriginal.Width)
+                    Dim iNewHeight = If(iHeight > 0, iHeight, oOriginal.Height)
+
+                    If Me.chkProportions.Checked Then
+                        ' Fit within the sizes given; a blank one does not limit the scale.
+                        Dim dScale = Math.Min(If(iWidth > 0, iWidth / oOriginal.Width, Double.MaxValue), If(iHeight > 0, iHeight / oOriginal.Height, Double.MaxValue))
+                        iNewWidth = Math.Max(1, CInt(Math.Round(oOriginal.Width * dScale)))
+                        iNewHeight = Math.Max(1, CInt(Math.Round(oOriginal.Height * dScale)))
+                    End If
+
+                    Using oResized As New Bitmap(iNewWidth, iNewHeight)
+                        Using oGraphics = Graphics.FromImage(oResized)
+                            Select Case xQuality
+                                Case Quality.Low
+                                    oGraphics.InterpolationMode = Drawing2D.InterpolationMode.NearestNeighbor
+                                    oGraphics.SmoothingMode = Drawing2D.SmoothingMode.HighSpeed
+                                Case Quality.High
+                                    oGraphics.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
+                                    oGraphics.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
+                                Case Else
+                                    oGraphics.InterpolationMode = Drawing2D.InterpolationMode.Bilinear
+                                    oGraphics.SmoothingMode = Drawing2D.SmoothingMode.Default
+                            End Select
+                            oGraphics.DrawImage(oOriginal, 0, 0, iNewWidth, iNewHeight)
+                        End Using 'oGraphics
+
+                        oResized.Save(IO.Path.Combine(sTargetDirectory, sFileName), SaveImageFormat(IO.Path.GetExtension(sFileName)))
+                    End Using 'oResized
+                End Using 'oOriginal
+            Next
+
+            Me.lblStatus.Text = String.Format("Done: {0} images resized", iCount)
+
+        Catch ex As Exception
+            MessageBox.Show(Me, ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        Finally
+            DisableControls(False)
+        End Try
+    End Sub
+
     Private Sub btnClose_Click(sender As Object, e As EventArgs) Handles btnClose.Click
         Me.Close()
     End Sub
@@ -339,7 +407,7 @@ Public Class frmMain
         Me.btnReset.Enabled = Not bDisabled
         Me.btnAbout.Enabled = Not bDisabled
         Me.btnSelectImageFolder.Enabled = Not bDisabled
-        Me.btnSelectCopyToFolder.Enabled = Not bDisabled
+        Me.btnSelectCopyToFolder.Enabled = Not bDisabled AndAlso Me.chkCopyImages.Checked
         Me.btnResize.Enabled = Not bDisabled
         Me.btnClose.Enabled = Not bDisabled
     End Sub
