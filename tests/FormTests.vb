@@ -37,6 +37,19 @@ Public Class FormTests
         End Using
     End Function
 
+    ''' <summary>
+    ''' Shows the main form over the settings in habitat, fills the size boxes and clicks Resize.
+    ''' </summary>
+    Private Shared Function ClickResize(sWidth As String, sHeight As String, bConstrain As Boolean) As frmMain
+        Dim oForm As New frmMain
+        oForm.Show()
+        oForm.txtWidth.Text = sWidth
+        oForm.txtHeight.Text = sHeight
+        oForm.chkProportions.Checked = bConstrain
+        oForm.btnResize.PerformClick()
+        Return oForm
+    End Function
+
     <Fact>
     Public Sub MainFormLoadsWithTitleAndButtonImages()
         Using oForm As New frmMain
@@ -124,13 +137,7 @@ Public Class FormTests
         habitat.General.CopyNotOverwrite = True
         habitat.General.CopyToDirectory = sCopyTo
 
-        Using oForm As New frmMain
-            oForm.Show()
-            oForm.txtWidth.Text = "50"
-            oForm.txtHeight.Text = "50"
-            oForm.chkProportions.Checked = True
-            oForm.btnResize.PerformClick()
-
+        Using oForm = ClickResize("50", "50", True)
             Assert.Equal(New Size(50, 25), ImageSize(IO.Path.Combine(sCopyTo, "wide.png")))
             Assert.Equal(New Size(25, 50), ImageSize(IO.Path.Combine(sCopyTo, "tall.jpg")))
             Assert.Equal(New Size(200, 100), ImageSize(sWide))
@@ -145,13 +152,7 @@ Public Class FormTests
         Dim sImage = MakeImage("photo.bmp", 200, 100, Imaging.ImageFormat.Bmp)
         habitat.General.PreviousFileDirectory = m_sFolder
 
-        Using oForm As New frmMain
-            oForm.Show()
-            oForm.txtWidth.Text = "40"
-            oForm.txtHeight.Text = ""
-            oForm.chkProportions.Checked = False
-            oForm.btnResize.PerformClick()
-
+        Using oForm = ClickResize("40", "", False)
             Assert.Equal(New Size(40, 100), ImageSize(sImage))
             Assert.Contains("1 images resized", oForm.lblStatus.Text)
             Assert.False(oForm.btnSelectCopyToFolder.Enabled)
