@@ -218,7 +218,7 @@ Public Class frmMain
             If Not oResponse.Success Then Throw New Exception(oResponse.Message)
 
         Catch ex As Exception
-
+            MessageBox.Show(Me, ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
     End Sub
 
@@ -239,7 +239,7 @@ Public Class frmMain
             If Not oResponse.Success Then Throw New Exception(oResponse.Message)
 
         Catch ex As Exception
-
+            MessageBox.Show(Me, ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
     End Sub
 
@@ -253,7 +253,7 @@ Public Class frmMain
             If Not oResponse.Success Then Throw New Exception(oResponse.Message)
 
         Catch ex As Exception
-
+            MessageBox.Show(Me, ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
     End Sub
 
@@ -272,7 +272,7 @@ Public Class frmMain
             If Not oResponse.Success Then Throw New Exception(oResponse.Message)
 
         Catch ex As Exception
-
+            MessageBox.Show(Me, ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
     End Sub
 
@@ -290,7 +290,7 @@ Public Class frmMain
             If Not oResponse.Success Then Throw New Exception(oResponse.Message)
 
         Catch ex As Exception
-
+            MessageBox.Show(Me, ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
 
     End Sub
