@@ -1,4 +1,3 @@
-''' <summary> '迭代: 品質 '''' </summary>
 Public Enum Quality
     Low = 1
     ''' <summary>
