@@ -10,21 +10,21 @@ Public Module Variables
     ''' <summary>
     ''' Loaded from the settings file on first use; the defaults when there is no file yet.
     ''' </summary>
-    Public habitat As HabitatSettings = LoadJsonSettings()
+    Public Settings As ProgramSettings = LoadJsonSettings()
 
     ''' <summary>
     ''' The search patterns of the image files that frmMain.SaveImageFormat knows.
     ''' </summary>
     Public arFileTypes() As String = {"*.bmp", "*.gif", "*.ico", "*.jpg", "*.jpeg", "*.png", "*.tif", "*.tiff", "*.wmf"}
 
-    Public Function LoadJsonSettings() As HabitatSettings
-        If Not IO.File.Exists(SettingsFile) Then Return New HabitatSettings
-        Return JsonConvert.DeserializeObject(Of HabitatSettings)(IO.File.ReadAllText(SettingsFile))
+    Public Function LoadJsonSettings() As ProgramSettings
+        If Not IO.File.Exists(SettingsFile) Then Return New ProgramSettings
+        Return JsonConvert.DeserializeObject(Of ProgramSettings)(IO.File.ReadAllText(SettingsFile))
     End Function
 
     Public Function SaveJsonSettings() As (Success As Boolean, Message As String)
         Try
-            IO.File.WriteAllText(SettingsFile, JsonConvert.SerializeObject(habitat, Formatting.Indented))
+            IO.File.WriteAllText(SettingsFile, JsonConvert.SerializeObject(Settings, Formatting.Indented))
             Return (True, "")
         Catch ex As Exception
             Return (False, ex.Message)
@@ -33,7 +33,7 @@ Public Module Variables
 
 End Module
 
-Public Class HabitatSettings
+Public Class ProgramSettings
     Public Property General As New GeneralSettings
 End Class
 

@@ -19,7 +19,7 @@ Public Class frmMain
             Me.m_bFormLoading = True
 
             Me.Text = GetPackageID()
-            With habitat.General
+            With Settings.General
 
                 FillListBoxWithImages(.PreviousFileDirectory)
 
@@ -35,7 +35,7 @@ Public Class frmMain
                 Me.txtHeight.Text = .ImageHeight
                 Me.chkProportions.Checked = .ConstrainDimensions
 
-            End With 'habitat.General
+            End With 'Settings.General
         Catch ex As Exception
             MessageBox.Show(Me, ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         Finally
@@ -50,7 +50,7 @@ Public Class frmMain
             With fbdImages
                 .Description = "Select the folder with images to resize"
                 .RootFolder = Environment.SpecialFolder.MyComputer
-                .SelectedPath = habitat.General.PreviousFileDirectory
+                .SelectedPath = Settings.General.PreviousFileDirectory
                 .ShowNewFolderButton = False
 
                 If .ShowDialog() = DialogResult.OK Then
@@ -58,9 +58,9 @@ Public Class frmMain
                     ' blocked; other drive roots pass.
                     If .SelectedPath.ToUpper = "C:\" Then Throw New Exception("You cannot work with the root of C:")
 
-                    habitat.General.PreviousFileDirectory = .SelectedPath
+                    Settings.General.PreviousFileDirectory = .SelectedPath
 
-                    ' The new path is already stored in habitat.General. If saving fails, the list
+                    ' The new path is already stored in Settings.General. If saving fails, the list
                     ' keeps the old folder's files.
                     Dim oResponse = SaveJsonSettings()
                     If Not oResponse.Success Then Throw New Exception(oResponse.Message)
@@ -79,13 +79,13 @@ Public Class frmMain
             With fbdCopyTo
                 .Description = "Select the folder the images will be copied into"
                 .RootFolder = Environment.SpecialFolder.MyComputer
-                .SelectedPath = habitat.General.CopyToDirectory
+                .SelectedPath = Settings.General.CopyToDirectory
                 .ShowNewFolderButton = False
 
                 If .ShowDialog() = DialogResult.OK Then
                     If .SelectedPath.ToUpper = "C:\" Then Throw New Exception("You cannot work with the root of C:")
 
-                    habitat.General.CopyToDirectory = .SelectedPath
+                    Settings.General.CopyToDirectory = .SelectedPath
 
                     Dim oResponse = SaveJsonSettings()
                     If Not oResponse.Success Then Throw New Exception(oResponse.Message)
@@ -143,7 +143,7 @@ Public Class frmMain
             Dim iHeight = CInteger(Me.txtHeight.Text)
             If iWidth <= 0 AndAlso iHeight <= 0 Then Throw New Exception("Enter a width, a height or both.")
 
-            Dim sSourceDirectory = habitat.General.PreviousFileDirectory
+            Dim sSourceDirectory = Settings.General.PreviousFileDirectory
             Dim sTargetDirectory = sSourceDirectory
             If Me.chkCopyImages.Checked Then
                 If Not VerifyDirectory(Me.txtCopyTo.Text) Then Throw New Exception("Select an existing folder to copy the images into.")
@@ -212,7 +212,7 @@ Public Class frmMain
 
             Me.btnSelectCopyToFolder.Enabled = Me.chkCopyImages.Checked
 
-            habitat.General.CopyNotOverwrite = Me.chkCopyImages.Checked
+            Settings.General.CopyNotOverwrite = Me.chkCopyImages.Checked
 
             Dim oResponse = SaveJsonSettings()
             If Not oResponse.Success Then Throw New Exception(oResponse.Message)
@@ -231,9 +231,9 @@ Public Class frmMain
         Try
             If m_bFormLoading Then Return
 
-            If Me.optLow.Checked Then habitat.General.ImageQuality = Quality.Low
-            If Me.optMedium.Checked Then habitat.General.ImageQuality = Quality.Medium
-            If Me.optHigh.Checked Then habitat.General.ImageQuality = Quality.High
+            If Me.optLow.Checked Then Settings.General.ImageQuality = Quality.Low
+            If Me.optMedium.Checked Then Settings.General.ImageQuality = Quality.Medium
+            If Me.optHigh.Checked Then Settings.General.ImageQuality = Quality.High
 
             Dim oResponse = SaveJsonSettings()
             If Not oResponse.Success Then Throw New Exception(oResponse.Message)
@@ -247,7 +247,7 @@ Public Class frmMain
         Try
             If m_bFormLoading Then Return
 
-            habitat.General.ConstrainDimensions = Me.chkProportions.Checked
+            Settings.General.ConstrainDimensions = Me.chkProportions.Checked
 
             Dim oResponse = SaveJsonSettings()
             If Not oResponse.Success Then Throw New Exception(oResponse.Message)
@@ -266,7 +266,7 @@ Public Class frmMain
             ' positive whole number as text or empty.
             If iWidth > 0 Then Me.txtWidth.Text = iWidth.ToString Else Me.txtWidth.Text = ""
 
-            habitat.General.ImageWidth = Me.txtWidth.Text
+            Settings.General.ImageWidth = Me.txtWidth.Text
 
             Dim oResponse = SaveJsonSettings()
             If Not oResponse.Success Then Throw New Exception(oResponse.Message)
@@ -284,7 +284,7 @@ Public Class frmMain
             ' Same rule as width: a positive whole number, or empty.
             If iHeight > 0 Then Me.txtHeight.Text = iHeight.ToString Else Me.txtHeight.Text = ""
 
-            habitat.General.ImageHeight = Me.txtHeight.Text
+            Settings.General.ImageHeight = Me.txtHeight.Text
 
             Dim oResponse = SaveJsonSettings()
             If Not oResponse.Success Then Throw New Exception(oResponse.Message)

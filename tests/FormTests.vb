@@ -15,7 +15,7 @@ Public Class FormTests
     Public Sub New()
         IO.Directory.CreateDirectory(m_sFolder)
         IO.File.Delete(SettingsFile)
-        habitat = LoadJsonSettings()
+        Settings = LoadJsonSettings()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -38,7 +38,7 @@ Public Class FormTests
     End Function
 
     ''' <summary>
-    ''' Shows the main form over the settings in habitat, fills the size boxes and clicks Resize.
+    ''' Shows the main form over the settings in Variables.Settings, fills the size boxes and clicks Resize.
     ''' </summary>
     Private Shared Function ClickResize(sWidth As String, sHeight As String, bConstrain As Boolean) As frmMain
         Dim oForm As New frmMain
@@ -80,7 +80,7 @@ Public Class FormTests
     <Fact>
     Public Sub FormShowsSavedSettingsAndTheFolderImages()
         MakeImage("a.png", 4, 4, Imaging.ImageFormat.Png)
-        With habitat.General
+        With Settings.General
             .PreviousFileDirectory = m_sFolder
             .CopyNotOverwrite = True
             .CopyToDirectory = m_sFolder
@@ -91,7 +91,7 @@ Public Class FormTests
         End With
         Assert.True(SaveJsonSettings().Success)
         ' As the next run of the program starts.
-        habitat = LoadJsonSettings()
+        Settings = LoadJsonSettings()
 
         Using oForm As New frmMain
             oForm.Show()
@@ -133,9 +133,9 @@ Public Class FormTests
         Dim sWide = MakeImage("wide.png", 200, 100, Imaging.ImageFormat.Png)
         Dim sTall = MakeImage("tall.jpg", 100, 200, Imaging.ImageFormat.Jpeg)
         Dim sCopyTo = IO.Directory.CreateDirectory(IO.Path.Combine(m_sFolder, "out")).FullName
-        habitat.General.PreviousFileDirectory = m_sFolder
-        habitat.General.CopyNotOverwrite = True
-        habitat.General.CopyToDirectory = sCopyTo
+        Settings.General.PreviousFileDirectory = m_sFolder
+        Settings.General.CopyNotOverwrite = True
+        Settings.General.CopyToDirectory = sCopyTo
 
         Using oForm = ClickResize("50", "50", True)
             Assert.Equal(New Size(50, 25), ImageSize(IO.Path.Combine(sCopyTo, "wide.png")))
@@ -150,7 +150,7 @@ Public Class FormTests
     <Fact>
     Public Sub ResizeWithoutProportionsKeepsABlankSideAndOverwrites()
         Dim sImage = MakeImage("photo.bmp", 200, 100, Imaging.ImageFormat.Bmp)
-        habitat.General.PreviousFileDirectory = m_sFolder
+        Settings.General.PreviousFileDirectory = m_sFolder
 
         Using oForm = ClickResize("40", "", False)
             Assert.Equal(New Size(40, 100), ImageSize(sImage))
